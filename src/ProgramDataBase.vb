@@ -36,18 +36,18 @@ Module ProgramDataBase
         ConnectionString = "User ID=" + fnReturnDecrypt(dbconnID, dbKey) +
                            "; Password=" + fnReturnDecrypt(dbconnPWD, dbKey) +
                            "; Initial Catalog=" + DataCatalogName +
-                           "; Data Source=" + fnReturnDecrypt(dbconnServer, dbKey)
+                           "; Data Source=" + My.Settings.DB_SERVER
     End Function
 
     ''' <summary>
-    ''' The catalog is sqlAlimiBellconnName, which is empty here. The server part uses a different
-    ''' key from the ID and password.
+    ''' The catalog is sqlAlimiBellconnName, which is empty here. The server comes from the
+    ''' DB_SERVER setting, as in ConnectionString.
     ''' </summary>
     Public Function SmsConnectionString() As String
         SmsConnectionString = "User ID=" + fnReturnDecrypt(sqlconnID, strHwan) +
                            "; Password=" + fnReturnDecrypt(sqlconnPWD, strHwan) +
                            "; Initial Catalog=" + sqlAlimiBellconnName +
-                           "; Data Source=" + fnReturnDecrypt(sqlconnServer, "SMS_SERVER_KEY_PLACEHOLDER")
+                           "; Data Source=" + My.Settings.DB_SERVER
     End Function
 
 

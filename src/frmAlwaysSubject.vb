@@ -39,11 +39,10 @@ Public Class frmAlwaysSubject
 
         Try
 
-            With ProgramDataBase
-                .MssqlCommand.CommandType = CommandType.StoredProcedure
-                .MssqlCommand.CommandText = AdminCode & "..SP_CALDATIA_SUBJECT_INSERT_UPDATE"
+                MssqlCommand.CommandType = CommandType.StoredProcedure
+                MssqlCommand.CommandText = AdminCode & "..SP_CALDATIA_SUBJECT_INSERT_UPDATE"
 
-                With .MssqlCommand.Parameters
+                With MssqlCommand.Parameters
                     ' The command object is shared through ProgramDataBase, so parameters left by
                     ' earlier calls must be cleared first.
                     .Clear()
@@ -52,10 +51,10 @@ Public Class frmAlwaysSubject
                     .Add("@ScoreTF", SqlDbType.Bit).Value = chkScore.Checked
                 End With
 
-                .MssqlConncetion.Open()
+                MssqlConncetion.Open()
                 ' ExecuteScalar returning 0 or less is read as a duplicate name, so the dialog
                 ' stays open; a null result also converts to 0 here.
-                Result = CInt(.MssqlCommand.ExecuteScalar())
+                Result = CInt(MssqlCommand.ExecuteScalar())
                 If Result > 0 Then
                     If subjectIdx > 0 Then
                         ShowMsg("과목 수정이 완료되었습니다", 2)
@@ -69,7 +68,6 @@ Public Class frmAlwaysSubject
                     MsgBox("이미 등록 된 과목입니다." & vbNewLine & "다른 과목을 입력하여 주세요", vbExclamation, "OMR프로")
                 End If
 
-            End With
         Catch ex As Exception
             WriteErrorReport(Me.Text, ex)
         Finally

@@ -398,7 +398,7 @@ Public Class frmMemberInfo
             ' removing the member row returns True.
             If RemoveQuery(memberName & " 원생을", "TB_MEMBER", "MemberCode", memberCode, False) Then
 
-                RemoveQuery("", "TB_CALDATIA_MARK", "MemberCode", memberCode, False)
+                RemoveQuery("", "TB_CALDATIA_MARK", "MemberCode", memberCode, True)
                 AddWorking(WorkingLogDiv.Delete, "원생 삭제", memberName, memberCode)
                 MemberList()
 

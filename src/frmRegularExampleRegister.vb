@@ -122,6 +122,7 @@ Public Class frmRegularExampleRegister
             ' Once answers are checked, the type, the subjects, the grid and btnInsert are locked.
             ' The title and date stay editable, and btnOK then saves only the sheet fields.
             If isAnswer Then
+                pnlAnswerChange.Visible = True
                 rdoType1.Enabled = False
                 rdoType2.Enabled = False
                 rdoType3.Enabled = False
@@ -1542,7 +1543,7 @@ Public Class frmRegularExampleRegister
                             Next
 
                             ShowMsg("시험지 수정이 완료되었습니다", 2)
-                            AddWorking(WorkingLogDiv.Insert, "정시시험 수정", txtExampleTitle.Text, CStr(exampleIdxCore))
+                            AddWorking(WorkingLogDiv.Update, "정시시험 수정", txtExampleTitle.Text, CStr(exampleIdxCore))
                             Me.DialogResult = Windows.Forms.DialogResult.OK
                         Catch ex As Exception
                             MsgBox("시험지 정답 입력에 실패하였습니다.", MsgBoxStyle.Exclamation, "OMR프로")

@@ -45,6 +45,7 @@ Public Class frmTalnemexAccount
             MssqlCommand.CommandType = CommandType.StoredProcedure
 
             MssqlCommand.CommandText = "PJ_OMR_SERVER..SP_ACCOUNT_SELECT"
+            MssqlCommand.Parameters.Clear()
 
             SqlDataReader = MssqlCommand.ExecuteReader
 

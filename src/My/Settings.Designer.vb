@@ -84,6 +84,23 @@ Namespace My
                 Me("CONFIG_SCANNER_INDEX") = value
             End Set
         End Property
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1")>  _
+        Public ReadOnly Property DB_SERVER() As String
+            Get
+                Return CType(Me("DB_SERVER"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Scan")>  _
+        Public ReadOnly Property OMR_SCAN_FOLDER() As String
+            Get
+                Return CType(Me("OMR_SCAN_FOLDER"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
