@@ -4,6 +4,63 @@ Imports DevExpress.XtraReports.UI
 Partial Public Class CaldaTiaMemberReport
     Inherits DevExpress.XtraReports.UI.XtraReport
 
+    ''' <summary>
+    ''' Reads the member's results, one row per subject of the exam in slot order, packed into slots
+    ''' 0 to subjectCount-1 (index 5 holds the totals), and fills the header labels.
+    ''' </summary>
+    Private Sub Update_ExamInfo()
+        ReDim subjectName(4) : ReDim subjectIdx(4) : ReDim isSubjectScore(4) : ReDim subjectExCount(4) : ReDim subjectAdjScore(4)
+        ReDim mySubjectScore(5) : ReDim mySubjectRank(5) : ReDim subjectAVE_All(5) : ReDim subjectAVE_TOP10(5) : ReDim subjectAVE_TOP30(5)
+        Dim xlSubjectName() As XRLabel = {xl_1_SubjectName01, xl_1_SubjectName02, xl_1_SubjectName03, xl_1_SubjectName04, xl_1_SubjectName05}
+
+        Try
+            Dim spName As String = PublicVars.AdminCode & "..SP_CALDATIA_SELECT_FOR_PRINT_REPORT"
+            Dim sp(1) As SqlParameter
+            sp(0) = New SqlParameter("@ExampleIdx", exampleIdx)
+            sp(1) = New SqlParameter("@MemberCode", memberCode)
+
+            DataTable = GetExecProcSelect(spName, sp)
+
+            subjectCount = DataTable.Rows.Count
+            For i = 0 To subjectCount - 1
+                Dim row As DataRow = DataTable.Rows(i)
+                subjectIdx(i) = CInt(row("SubjectIdx"))
+                subjectName(i) = CStr(row("SubjectName"))
+                isSubjectScore(i) = CBool(row("ScoreTF"))
+                subjectExCount(i) = CInt(row("QuestionCount"))
+                mySubjectScore(i) = CDbl(row("Score"))
+                mySubjectRank(i) = CInt(row("Rank"))
+                subjectAdjScore(i) = CDbl(row("AdjScore"))
+                subjectAVE_All(i) = CDbl(row("AveAll"))
+                subjectAVE_TOP10(i) = CDbl(row("AveTop10"))
+                subjectAVE_TOP30(i) = CDbl(row("AveTop30"))
+                xlSubjectName(i).Text = subjectName(i)
+
+                ' The header and the totals are the same on every row.
+                xlReportTitle.Text = String.Format("{0} REPORT", row("ExampleTitle"))
+                xlMemberName.Text = CStr(row("MemberName"))
+                xlMemberCode.Text = memberCode
+                xlDiv.Text = CStr(row("GroupName"))
+                xlRegDate.Text = CDate(row("RegDate")).ToString("yyyy년 MM월 dd일")
+                xlExamDiv.Text = "상시시험"
+                exampleMemberCount = CInt(row("MemberCount"))
+                mySubjectScore(5) = CDbl(row("TotalScore"))
+                mySubjectRank(5) = CInt(row("TotalRank"))
+                subjectAVE_All(5) = CDbl(row("TotalAveAll"))
+                subjectAVE_TOP10(5) = CDbl(row("TotalAveTop10"))
+                subjectAVE_TOP30(5) = CDbl(row("TotalAveTop30"))
+                If isSubjectScore.Contains(True) Then xl_1_AdjustTotal.Text = row("AdjTotal") & "/" & Math.Round(CDbl(row("AdjTotal")) / subjectCount, 1)
+            Next
+            For i = subjectCount To 4
+                xlSubjectName(i).Text = String.Empty
+            Next
+
+        Catch ex As Exception
+            WriteErrorReport(Me.Text, ex)
+        End Try
+
+    End Sub
+
     Private Sub Update_bnd1()
         Dim cntSum = 0.0
         Dim scoreSum = 0.0
@@ -121,7 +178,7 @@ Partial Public Class CaldaTiaMemberReport
             chtBnd2.Series(0).Points(Math.Truncate(mySubjectScore(5) / subjectCount / 10)).Color = Drawing.Color.Green
             ' This is set after the green bar, so when both fall in the same bucket the bar ends
             ' up red.
-            chtBnd2.Series(0).Points(Math.Truncate(subjectAVE_All(5) / 10)).Color = Drawing.Color.Red
+            chtBnd2.Series(0).Points(Math.Truncate(subjectAVE_All(5) / subjectCount / 10)).Color = Drawing.Color.Red
 
         Catch ex As Exception
             WriteErrorReport(Me.Text, ex)

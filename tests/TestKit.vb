@@ -37,7 +37,7 @@ Public Module TestKit
                                 Dim act = dialogs(i).Value
                                 dialogs.RemoveAt(i)
                                 handled.Add(f)
-                                f.BeginInvoke(New Action(Sub() act(f)))
+                                f.BeginInvoke(New Action(Sub() RunDialog(act, f)))
                             End If
                         End If
                     End SyncLock
@@ -64,6 +64,18 @@ Public Module TestKit
         If pick IsNot Nothing Then pick.PerformClick() Else f.DialogResult = CType(answer, DialogResult)
     End Sub
 
+    Private dialogFailure As Exception
+
+    ''' <summary>Runs a dialog's action; a failing one closes the dialog, and the failure is thrown by the next Click.</summary>
+    Private Sub RunDialog(act As Action(Of Form), f As Form)
+        Try
+            act(f)
+        Catch ex As Exception
+            dialogFailure = ex
+            f.DialogResult = DialogResult.Abort
+        End Try
+    End Sub
+
     ''' <summary>When a modal form of type T opens, runs the action on it once.</summary>
     Public Sub OnDialog(Of T As Form)(action As Action(Of T))
         EnsureWatcher()
@@ -88,6 +100,11 @@ Public Module TestKit
             DirectCast(target, ToolStripItem).PerformClick()
         Else
             target.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {EventArgs.Empty})
+        End If
+        If dialogFailure IsNot Nothing Then
+            Dim ex = dialogFailure
+            dialogFailure = Nothing
+            Throw New Exception("a dialog's check failed", ex)
         End If
     End Sub
 
