@@ -19,6 +19,7 @@ Public Class frmMain
                     Dim nH As Integer = CInt(My.Settings.CONFIG_MAIN_Y_HEIGHT.Split(";"c)(1))
 
                     Me.WindowState = FormWindowState.Normal
+                    Me.StartPosition = FormStartPosition.Manual
 
                     ' Coordinates below -10000 are treated as off-screen: the window moves to the
                     ' top-left corner and keeps its saved size.
@@ -107,8 +108,10 @@ Public Class frmMain
             End If
 
 
-            ' The log entry is written before Application.Exit ends the message loop.
+            ' The log entry is written before Application.Exit ends the message loop. The window is
+            ' hidden first, so the Closing that Application.Exit raises does not ask again.
             AddWorking(ProgramMethod.WorkingLogDiv.Run, "프로그램 종료", "", "")
+            Me.Hide()
             Application.Exit()
 
         Catch ex As Exception
