@@ -36,7 +36,7 @@ case "${1:-start}" in
     build; services
     runner="$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3" -name xunit.console.exe -path '*net48*' | head -1)"
     set +e
-    xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/bin/Debug/net48/OMRPRO.Tests.dll -noshadow -parallel none | tee /tmp/omr-tests.log
+    timeout 900 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/bin/Debug/net48/OMRPRO.Tests.dll -noshadow -parallel none -maxthreads 1 | tee /tmp/omr-tests.log
     rc=${PIPESTATUS[0]}
     set -e
     total=$(grep -oE 'Total: [0-9]+' /tmp/omr-tests.log | tail -1 | grep -oE '[0-9]+' || echo 0)

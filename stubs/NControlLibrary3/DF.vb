@@ -60,15 +60,11 @@ Namespace NControlLibrary3
             If AutoClose > 0 Then tmrClose.Interval = AutoClose * 1000 : tmrClose.Start()
         End Sub
 
+        ' Closed rather than hidden (DF.MessageBox makes a new one): under Mono's X11 driver, hiding a window
+        ' while a modal dialog is open can wait for the unmap forever.
         Private Sub tmrClose_Tick(sender As Object, e As EventArgs) Handles tmrClose.Tick
             tmrClose.Stop()
-            Hide()
-        End Sub
-
-        ' The instance is shared: closing by the user only hides it.
-        Protected Overrides Sub OnFormClosing(e As FormClosingEventArgs)
-            If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True : tmrClose.Stop() : Hide()
-            MyBase.OnFormClosing(e)
+            BeginInvoke(New MethodInvoker(AddressOf Dispose))
         End Sub
     End Class
 
@@ -76,10 +72,10 @@ Namespace NControlLibrary3
 
         Private mMessageBox As frmMessageBox
 
-        ''' <summary>The one shared message box (made again if it was disposed).</summary>
+        ''' <summary>The one shared message box (made again once closed, or if another thread made it).</summary>
         Public ReadOnly Property MessageBox As frmMessageBox
             Get
-                If mMessageBox Is Nothing OrElse mMessageBox.IsDisposed Then mMessageBox = New frmMessageBox
+                If mMessageBox Is Nothing OrElse mMessageBox.IsDisposed OrElse (mMessageBox.IsHandleCreated AndAlso mMessageBox.InvokeRequired) Then mMessageBox = New frmMessageBox
                 Return mMessageBox
             End Get
         End Property
