@@ -34,7 +34,7 @@ case "${1:-start}" in
   start) build; services; exec mono src/bin/Debug/net48/OMRPRO.exe ;;
   test)
     build; services
-    runner="$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3" -name xunit.console.exe -path '*net48*' | head -1)"
+    runner="$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3" -path '*/tools/net48/xunit.console.exe' | head -1)"
     set +e
     timeout 900 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/bin/Debug/net48/OMRPRO.Tests.dll -noshadow -parallel none -maxthreads 1 | tee /tmp/omr-tests.log
     rc=${PIPESTATUS[0]}
