@@ -72,10 +72,10 @@ Namespace NControlLibrary3
 
         Private mMessageBox As frmMessageBox
 
-        ''' <summary>The one shared message box (made again once closed, or if another thread made it).</summary>
+        ''' <summary>The one shared message box (made again once closed).</summary>
         Public ReadOnly Property MessageBox As frmMessageBox
             Get
-                If mMessageBox Is Nothing OrElse mMessageBox.IsDisposed OrElse (mMessageBox.IsHandleCreated AndAlso mMessageBox.InvokeRequired) Then mMessageBox = New frmMessageBox
+                If mMessageBox Is Nothing OrElse mMessageBox.IsDisposed Then mMessageBox = New frmMessageBox
                 Return mMessageBox
             End Get
         End Property
