@@ -2,6 +2,7 @@
 # ./omr.sh build | services | start | test
 #   build    - dotnet build of the solution (program, stand-ins, tests)
 #   services - PostgreSQL running with db/ loaded, and the SQL Server stand-in listening on 127.0.0.1:1433
+#              (the pid of a stand-in it starts goes to stubs/SqlServer/bin/SqlServer.pid)
 #   start    - build, services, then the program on the user's X display
 #   test     - build, services, then the tests under Xvfb
 set -euo pipefail
@@ -24,6 +25,7 @@ services() {
   PGOPTIONS="-c client_min_messages=warning" PGPASSWORD=omr psql -h 127.0.0.1 -U omr -d omr -q -v ON_ERROR_STOP=1 -f db/PJ_OMR_SERVER.sql
   if ! (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null; then
     nohup mono stubs/SqlServer/bin/Debug/net48/SqlServer.exe >/tmp/omr-sqlserver.log 2>&1 &
+    echo $! > stubs/SqlServer/bin/SqlServer.pid
     for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null && break; sleep 0.2; done
   fi
 }

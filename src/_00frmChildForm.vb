@@ -22,6 +22,14 @@ Public Class _00frmChildForm
         MyBase.Dispose(disposing)
     End Sub
 
+    ' frmMain은 닫히는 자식 폼의 탭을 MdiChildActivate에서 지우지만, Mono는 자식 폼이 닫힐 때
+    ' 그 이벤트를 올리지 않으므로 이 폼 이름의 탭을 여기서 지운다.
+    Protected Overrides Sub OnFormClosed(e As System.Windows.Forms.FormClosedEventArgs)
+        Dim main As frmMain = TryCast(Me.MdiParent, frmMain)
+        If main IsNot Nothing AndAlso main.tcChildeForm.TabPages(Me.Name) IsNot Nothing Then main.tcChildeForm.TabPages(Me.Name).Dispose()
+        MyBase.OnFormClosed(e)
+    End Sub
+
     Private Sub InitializeComponent()
         Me.pnlMenuOutLine = New System.Windows.Forms.Panel()
         Me.Panel1 = New System.Windows.Forms.Panel()

@@ -55,7 +55,7 @@ Public Class _00frmShowDialog
         Me.MinimizeBox = False
         Me.Name = "_00frmShowDialog"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "OMR프로"
         Me.ResumeLayout(False)
     End Sub

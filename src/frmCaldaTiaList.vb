@@ -35,6 +35,7 @@ Public Class frmCaldaTiaList
             With lvCaldaTia
                 .BeginUpdate()
                 .Items.Clear()
+                lvCaldaTia_SelectedIndexChanged(lvCaldaTia, EventArgs.Empty)
 
                 If SqlDataReader.HasRows = True Then
                     Dim item As ListViewItem

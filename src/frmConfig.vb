@@ -184,6 +184,7 @@ Public Class frmConfig
             SqlDataReader = MssqlCommand.ExecuteReader
             lvAlwaysSubject.BeginUpdate()
             lvAlwaysSubject.Items.Clear()
+            lvAlwaysSubject_SelectedIndexChanged(lvAlwaysSubject, EventArgs.Empty)
 
             If SqlDataReader.HasRows = True Then
                 Do While SqlDataReader.Read = True
@@ -216,6 +217,7 @@ Public Class frmConfig
             SqlDataReader = MssqlCommand.ExecuteReader
             lvRegularSubject.BeginUpdate()
             lvRegularSubject.Items.Clear()
+            lvRegularSubject_SelectedIndexChanged(lvRegularSubject, EventArgs.Empty)
 
             If SqlDataReader.HasRows = True Then
                 Do While SqlDataReader.Read = True
@@ -257,6 +259,7 @@ Public Class frmConfig
             SqlDataReader = MssqlCommand.ExecuteReader
             lvRegular.BeginUpdate()
             lvRegular.Items.Clear()
+            lvRegular_SelectedIndexChanged(lvRegular, EventArgs.Empty)
 
             If SqlDataReader.HasRows = True Then
                 Do While SqlDataReader.Read = True
@@ -296,6 +299,7 @@ Public Class frmConfig
             SqlDataReader = MssqlCommand.ExecuteReader
             lvMemberGroup.BeginUpdate()
             lvMemberGroup.Items.Clear()
+            lvMemberGroup_SelectedIndexChanged(lvMemberGroup, EventArgs.Empty)
 
             If SqlDataReader.HasRows = True Then
                 Do While SqlDataReader.Read = True

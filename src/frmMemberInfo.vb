@@ -41,6 +41,7 @@ Public Class frmMemberInfo
             DataTable = GetExecProcSelect(ExecProcNm, SPParas)
 
             lvMember.Items.Clear()
+            lvMember_SelectedIndexChanged(lvMember, EventArgs.Empty)
 
             lvMember.BeginUpdate()
 
@@ -113,6 +114,7 @@ Public Class frmMemberInfo
             lvCaldaTia.BeginUpdate()
 
             lvCaldaTia.Items.Clear()
+            lvCaldaTia_SelectedIndexChanged(lvCaldaTia, EventArgs.Empty)
 
             If SqlDataReader.HasRows Then
 
@@ -174,6 +176,7 @@ Public Class frmMemberInfo
             lvRegularExample.BeginUpdate()
 
             lvRegularExample.Items.Clear()
+            lvRegularExample_SelectedIndexChanged(lvRegularExample, EventArgs.Empty)
 
             If SqlDataReader.HasRows Then
 

@@ -33,6 +33,7 @@ Public Class frmRegularExampleList
             With lvRegularExample
                 .BeginUpdate()
                 .Items.Clear()
+                lvRegularExample_SelectedIndexChanged(lvRegularExample, EventArgs.Empty)
 
                 If SqlDataReader.HasRows = True Then
                     Dim item As ListViewItem

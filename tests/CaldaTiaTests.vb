@@ -203,14 +203,20 @@ Public Class CaldaTiaTests
     End Sub
 
     <Fact>
-    Public Sub Delete_RefusedWhileMarked()
+    Public Sub Delete_RefusedWhileMarked_NothingLeftToMark()
         Dim idx = NewExam(Title())
         Mark(idx, "10001", "1,2,3,4,5")
         TestKit.Messages.Clear()
         WithList(idx, Sub(list) TestKit.Click(list.btnExampleDel))
         Assert.Equal("초기화 진행 후 시험을 삭제하여 주세요.", TestKit.LastMessage())
         WithList(idx, Sub(list) TestKit.Click(list.btnMarkDel))
-        WithList(idx, Sub(list) TestKit.Click(list.btnExampleDel))
+        WithList(idx, Sub(list)
+                          TestKit.Click(list.btnExampleDel)
+                          TestKit.OnDialog(Of frmCaldaTiaMark)(Sub(d) d.Close())   ' opens only if the deleted exam is still picked
+                          TestKit.Click(list.btnExampleMark)
+                          TestKit.ForgetDialogs()
+                      End Sub)
+        Assert.Equal("채점 할 시험을 선택하여 주세요.", TestKit.LastMessage())
         Assert.Equal(0L, Scalar("SELECT count(*) FROM tb_caldatia WHERE exampleidx = " & idx))
         Assert.Equal(0L, Scalar("SELECT count(*) FROM tb_caldatia_answer WHERE exampleidx = " & idx))
     End Sub

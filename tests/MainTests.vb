@@ -46,6 +46,24 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub ClosingAChild_DropsItsTab()
+        Dim main As New frmMain
+        main.Show()
+        Try
+            TestKit.Click(main.tsbMemberInfo)
+            TestKit.Click(main.tsbCaldaTia)
+            TestKit.Click(main.MdiChildren.OfType(Of frmCaldaTiaList).Single().btnClose)
+            Assert.Equal({"frmMemberInfo"}, main.tcChildeForm.TabPages.Cast(Of TabPage).Select(Function(p) p.Name))
+            TestKit.Click(main.MdiChildren.OfType(Of frmMemberInfo).Single().btnClose)
+            Assert.Empty(main.tcChildeForm.TabPages)
+        Finally
+            main.Hide()
+            main.Close()
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Exit_AsksOnce_SavesBounds_RestoredAtNextStart_WritesUsageLog()
         ' Application.Exit ends the message loop of its own thread, so the window runs on a thread of its own.
         Dim asked = TestKit.Messages.Count

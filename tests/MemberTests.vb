@@ -5,14 +5,14 @@ Imports OMR_PRO
 Public Class MemberTests
     Implements IClassFixture(Of MemberTests.Academy)
 
-    ''' <summary>Groups 1반 2반 3반; 김민수 (1반), 김하나 (2반), 이영희 (no group) to list, 박철수 (3반) to edit, 정희수 to delete.</summary>
+    ''' <summary>Groups 1반 2반 3반; 김민수 (1반), 김하나 (2반), 이영희 and ParkJunho (no group) to list, 박철수 (3반) to edit, 정희수 to delete.</summary>
     Public Class Academy
         Public Sub New()
             TestKit.NewAcademy()
             TestKit.Query("INSERT INTO tb_member_group (groupname) VALUES ('1반'), ('2반'), ('3반');" &
                 "INSERT INTO tb_member (membercode, membername, membersex, membergroup, membermobile, mobiletf, memo) VALUES " &
                 "('50001', '김민수', '남자', 1, '', false, ''), ('50002', '김하나', '여자', 2, '', false, ''), ('50003', '이영희', '여자', 0, '', false, '')," &
-                "('50004', '박철수', '남자', 3, '010-1111-2222', true, '메모'), ('50005', '정희수', '여자', 0, '', false, '')")
+                "('50004', '박철수', '남자', 3, '010-1111-2222', true, '메모'), ('50005', '정희수', '여자', 0, '', false, ''), ('50007', 'ParkJunho', '남자', 0, '', false, '')")
         End Sub
     End Class
 
@@ -44,6 +44,11 @@ Public Class MemberTests
             f.txtSearchName.Text = "김"
             TestKit.Click(f.btnSearch)
             Assert.Equal({"김민수", "김하나"}, Names(f))
+            f.txtSearchName.Text = "park"
+            TestKit.Click(f.btnSearch)
+            Assert.Equal({"ParkJunho"}, Names(f))
+            f.txtSearchName.Text = "김"
+            TestKit.Click(f.btnSearch)
 
             Dim tree = DirectCast(f.tvMemberGroup.Controls.Find("tvMemberGroup", True)(0), TreeView)
             Assert.Equal({"전체 그룹", "1반", "2반", "3반"}, tree.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
@@ -106,7 +111,7 @@ Public Class MemberTests
     End Sub
 
     <Fact>
-    Public Sub Delete_OneConfirmation_MarksGoToo()
+    Public Sub Delete_OneConfirmation_MarksGoToo_NothingLeftToEdit()
         Dim exam = Scalar("INSERT INTO tb_caldatia (exampletitle) VALUES ('삭제용') RETURNING exampleidx")
         TestKit.Query("INSERT INTO tb_caldatia_mark (exampleidx, membercode, subjectidx, question, mark) VALUES (" & exam & ", '50005', 0, 1, '1')")
         TestKit.Messages.Clear()
@@ -116,8 +121,17 @@ Public Class MemberTests
             TestKit.Answers.Enqueue(MsgBoxResult.Yes)
             TestKit.Click(f.btnMemberDel)
             Assert.DoesNotContain("정희수", Names(f))
+            Dim members = Scalar("SELECT count(*) FROM tb_member")
+            TestKit.OnDialog(Of frmMemberRegister)(Sub(d)                 ' opens only if the deleted member is still picked
+                                                       TestKit.Click(d.btnOK)
+                                                       TestKit.Click(d.btnOK)
+                                                       d.Close()
+                                                   End Sub)
+            TestKit.Click(f.btnMemberMod)
+            TestKit.ForgetDialogs()
+            Assert.Equal(members, Scalar("SELECT count(*) FROM tb_member"))
         End Using
-        Assert.Equal({"선택한 정희수 원생을 정말로 삭제하시겠습니까?"}, TestKit.Messages)
+        Assert.Equal({"선택한 정희수 원생을 정말로 삭제하시겠습니까?", "수정 할 원생을 선택하여 주세요."}, TestKit.Messages)
         Assert.Equal(0L, Scalar("SELECT (SELECT count(*) FROM tb_member WHERE membercode = '50005') + (SELECT count(*) FROM tb_caldatia_mark WHERE membercode = '50005')"))
         Assert.Equal("Delete", Scalar("SELECT workdiv FROM tb_users_usage WHERE userwork = '원생 삭제' AND membercode = '50005'"))
     End Sub

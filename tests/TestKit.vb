@@ -84,6 +84,13 @@ Public Module TestKit
         End SyncLock
     End Sub
 
+    ''' <summary>Drops the dialog actions that no dialog has taken.</summary>
+    Public Sub ForgetDialogs()
+        SyncLock dialogs
+            dialogs.Clear()
+        End SyncLock
+    End Sub
+
     ''' <summary>The last message shown, or Nothing.</summary>
     Public Function LastMessage() As String
         EnsureWatcher()

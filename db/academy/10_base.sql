@@ -228,7 +228,7 @@ CREATE OR REPLACE FUNCTION sp_member_select_list(groupidx integer DEFAULT 0, sea
 RETURNS TABLE ("MemberCode" text, "MemberName" text, "MemberSex" text) LANGUAGE sql AS $$
     SELECT m.membercode, m.membername, m.membersex FROM tb_member m
     WHERE (coalesce($1, 0) <= 0 OR m.membergroup = $1)
-      AND (coalesce($2, '') = '' OR strpos(m.membername, $2) > 0)
+      AND (coalesce($2, '') = '' OR strpos(lower(m.membername), lower($2)) > 0)
     ORDER BY m.membercode
 $$;
 

@@ -126,7 +126,7 @@ LANGUAGE sql AS $$
            coalesce((SELECT s.subjectname FROM vw_caldatia_slot s WHERE s.exampleidx = c.exampleidx AND s.slot = 5), ''),
            c.regdate, c.exampleidx
     FROM tb_caldatia c
-    WHERE c.regdate BETWEEN $1 AND $2 AND strpos(c.exampletitle, coalesce($3, '')) > 0
+    WHERE c.regdate BETWEEN $1 AND $2 AND strpos(lower(c.exampletitle), lower(coalesce($3, ''))) > 0
     ORDER BY c.regdate DESC, c.exampleidx DESC
 $$;
 

@@ -138,7 +138,7 @@ LANGUAGE sql AS $$
                            WHERE sl.exampleidx = e.exampleidx), '') AS names
           FROM tb_regular_example e
           WHERE e.regdate BETWEEN $1 AND $2) x
-    WHERE coalesce($3, '') = '' OR strpos(x.exampletitle, $3) > 0 OR strpos(x.names, $3) > 0
+    WHERE coalesce($3, '') = '' OR strpos(lower(x.exampletitle), lower($3)) > 0 OR strpos(lower(x.names), lower($3)) > 0
     ORDER BY x.regdate DESC, x.exampleidx DESC
 $$;
 
