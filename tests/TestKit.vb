@@ -128,9 +128,14 @@ Public Module TestKit
 
     Public Const Password As String = "Omr!pass1234"
 
-    ''' <summary>A user ID no earlier run has taken (its first three letters also make the AdminCode).</summary>
+    Private ReadOnly idLetters As New Random()
+
+    ''' <summary>
+    ''' A user ID no earlier run has taken. Its first three letters also make the AdminCode, beside the day and a number
+    ''' under 99, so they are random letters to keep the academies made on one day apart.
+    ''' </summary>
     Public Function NewUserId() As String
-        Return "t" & Guid.NewGuid().ToString("N").Substring(0, 10)
+        Return String.Concat(Enumerable.Range(0, 3).Select(Function(i) ChrW(AscW("a"c) + idLetters.Next(26)))) & Guid.NewGuid().ToString("N").Substring(0, 8)
     End Function
 
     ''' <summary>
