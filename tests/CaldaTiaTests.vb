@@ -30,10 +30,6 @@ Public Class CaldaTiaTests
         Return "상시" & Guid.NewGuid().ToString("N").Substring(0, 8)
     End Function
 
-    Private Shared Function Scalar(sql As String) As Object
-        Return TestKit.Query(sql).Rows(0)(0)
-    End Function
-
     ''' <summary>국어 in slot 01 (keys 1,2,3 worth 10,20,30) and 사회 in slot 03 (keys 4,5 worth 50 each).</summary>
     Private Shared Function NewExam(examTitle As String) As Integer
         Dim idx = CInt(Scalar(String.Format("SELECT sp_caldatia_insert_update(exampleidx => 0, exampletitle => '{0}', subjectidx01 => {1}, " &
@@ -63,18 +59,12 @@ Public Class CaldaTiaTests
 
     ''' <summary>Opens the list from the main window's 상시시험 button and selects the exam.</summary>
     Private Shared Sub WithList(idx As Integer, action As Action(Of frmCaldaTiaList))
-        Dim main As New frmMain
-        main.Show()
-        Try
-            TestKit.Click(main.tsbCaldaTia)
-            Dim list = main.MdiChildren.OfType(Of frmCaldaTiaList).Single()
-            If idx > 0 Then list.lvCaldaTia.Items.Cast(Of ListViewItem).Single(Function(i) CInt(i.Tag) = idx).Selected = True
-            action(list)
-        Finally
-            main.Hide()
-            main.Close()
-            main.Dispose()
-        End Try
+        TestKit.WithMain(Sub(main)
+                             TestKit.Click(main.tsbCaldaTia)
+                             Dim list = main.MdiChildren.OfType(Of frmCaldaTiaList).Single()
+                             If idx > 0 Then list.lvCaldaTia.Items.Cast(Of ListViewItem).Single(Function(i) CInt(i.Tag) = idx).Selected = True
+                             action(list)
+                         End Sub)
     End Sub
 
     Private Shared Function SheetDir(examTitle As String) As String

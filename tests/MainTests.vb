@@ -16,9 +16,7 @@ Public Class MainTests
 
     <Fact>
     Public Sub Toolbar_OpensChildrenWithTabs_SecondClickActivates_ConfigAsDialog()
-        Dim main As New frmMain
-        main.Show()
-        Try
+        TestKit.WithMain(Sub(main)
             TestKit.Click(main.tsbMemberInfo)
             TestKit.Click(main.tsbCaldaTia)
             TestKit.Click(main.tsbRegularExample)
@@ -38,29 +36,19 @@ Public Class MainTests
                                            End Sub)
             TestKit.Click(main.tsbConfig)
             Assert.True(modal)
-        Finally
-            main.Hide()
-            main.Close()
-            main.Dispose()
-        End Try
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub ClosingAChild_DropsItsTab()
-        Dim main As New frmMain
-        main.Show()
-        Try
+        TestKit.WithMain(Sub(main)
             TestKit.Click(main.tsbMemberInfo)
             TestKit.Click(main.tsbCaldaTia)
             TestKit.Click(main.MdiChildren.OfType(Of frmCaldaTiaList).Single().btnClose)
             Assert.Equal({"frmMemberInfo"}, main.tcChildeForm.TabPages.Cast(Of TabPage).Select(Function(p) p.Name))
             TestKit.Click(main.MdiChildren.OfType(Of frmMemberInfo).Single().btnClose)
             Assert.Empty(main.tcChildeForm.TabPages)
-        Finally
-            main.Hide()
-            main.Close()
-            main.Dispose()
-        End Try
+        End Sub)
     End Sub
 
     <Fact>

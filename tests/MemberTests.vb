@@ -27,10 +27,6 @@ Public Class MemberTests
         f.lvMember.Items.Cast(Of ListViewItem).Single(Function(i) CStr(i.Tag) = code).Selected = True
     End Sub
 
-    Private Shared Function Scalar(sql As String) As Object
-        Return TestKit.Query(sql).Rows(0)(0)
-    End Function
-
     ' ------------------------------------------------------------------ jobs
 
     <Fact>

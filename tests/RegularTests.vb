@@ -51,24 +51,14 @@ Public Class RegularTests
                                     idx, member, series, marks))
     End Sub
 
-    Private Shared Function Scalar(sql As String) As Object
-        Return TestKit.Query(sql).Rows(0)(0)
-    End Function
-
     ''' <summary>Opens the list from the main window's 정시시험 button and selects the exam.</summary>
     Private Shared Sub WithList(idx As Integer, action As Action(Of frmRegularExampleList))
-        Dim main As New frmMain
-        main.Show()
-        Try
-            TestKit.Click(main.tsbRegularExample)
-            Dim list = main.MdiChildren.OfType(Of frmRegularExampleList).Single()
-            If idx > 0 Then list.lvRegularExample.Items.Cast(Of ListViewItem).Single(Function(i) CInt(i.Tag) = idx).Selected = True
-            action(list)
-        Finally
-            main.Hide()
-            main.Close()
-            main.Dispose()
-        End Try
+        TestKit.WithMain(Sub(main)
+                             TestKit.Click(main.tsbRegularExample)
+                             Dim list = main.MdiChildren.OfType(Of frmRegularExampleList).Single()
+                             If idx > 0 Then list.lvRegularExample.Items.Cast(Of ListViewItem).Single(Function(i) CInt(i.Tag) = idx).Selected = True
+                             action(list)
+                         End Sub)
     End Sub
 
     Private Shared Function SheetFolder(ParamArray sheets() As String) As String

@@ -182,6 +182,24 @@ Public Module TestKit
         End Using
     End Function
 
+    ''' <summary>The first value of a SQL batch's result, run as Query runs it.</summary>
+    Public Function Scalar(sql As String) As Object
+        Return Query(sql).Rows(0)(0)
+    End Function
+
+    ''' <summary>Shows a main window, runs the action on it, then closes it (hidden first, so it does not ask).</summary>
+    Public Sub WithMain(action As Action(Of OMR_PRO.frmMain))
+        Dim main As New OMR_PRO.frmMain
+        main.Show()
+        Try
+            action(main)
+        Finally
+            main.Hide()
+            main.Close()
+            main.Dispose()
+        End Try
+    End Sub
+
     ''' <summary>Signs up a fresh academy and logs in with it; returns its AdminCode.</summary>
     Public Function NewAcademy() As String
         Dim id = NewUserId()
