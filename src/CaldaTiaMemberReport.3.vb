@@ -195,6 +195,7 @@ Partial Public Class CaldaTiaMemberReport
                         .SizeF = New SizeF(34, 23)
                         .StyleName = "cstTableBody"
                         .Font = New Font("맑은 고딕", 7)
+                        .StylePriority.UseFont = False
                         .BackColor = Color.FromArgb(250, 236, 234)
                         .TextAlignment = TextAlignment.MiddleCenter
                         .StylePriority.UseBorders = False

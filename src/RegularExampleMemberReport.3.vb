@@ -179,6 +179,7 @@ Partial Public Class RegularExampleMemberReport
                     lblRsTB(test1 + dtl * 20).SizeF = New SizeF(34, 23)
                     lblRsTB(test1 + dtl * 20).StyleName = "cstTableBody"
                     lblRsTB(test1 + dtl * 20).Font = New Font("맑은 고딕", 7)
+                    lblRsTB(test1 + dtl * 20).StylePriority.UseFont = False
                     lblRsTB(test1 + dtl * 20).BackColor = Color.FromArgb(250, 236, 234)
                     lblRsTB(test1 + dtl * 20).TextAlignment = TextAlignment.MiddleCenter
                     lblRsTB(test1 + dtl * 20).StylePriority.UseBorders = False
