@@ -97,7 +97,11 @@ Public Class CaldaTiaRankReport
 
             ' Divides by the headcount from the exam row, not the score row count, rounded to one
             ' place: AVE values 80 and 91 with MemberCount 2 give 85.5.
-            xlAVE.Text = Math.Round(AveScoreTotal / MemberCount, 1)
+            If MemberCount > 0 Then
+                xlAVE.Text = Math.Round(AveScoreTotal / MemberCount, 1)
+            Else
+                xlAVE.Text = ""
+            End If
         Catch ex As Exception
             ' Any failure is logged, and the sheet prints whatever was already filled in.
             WriteErrorReport(Me.Text, ex)
