@@ -76,11 +76,11 @@ Partial Public Class RegularExampleMemberReport
                         If IsDBNull(ThisRow.Item("StdScore5")) = False Then xl_1_Adjust05.Text = ThisRow.Item("StdScore5")
                         ' The adjusted total uses raw scores for the two fixed subjects and
                         ' standardized scores for subjects 3 to 5. For example, 80+90+70+60+50 =
-                        ' 350, and 350 / 5 gives 70.0. CDbl on a DBNull StdScore throws here,
-                        ' unlike the guarded lines above, and the catch then skips ranks, averages
-                        ' and the chart. A tempSubjectCount of zero prints Infinity or NaN rather
+                        ' 350, and 350 / 5 gives 70.0. Like the guarded lines above, the total is
+                        ' filled only when all three standardized scores are present. A
+                        ' tempSubjectCount of zero prints Infinity or NaN rather
                         ' than throwing.
-                        xl_1_AdjustTotal.Text = CStr(CDbl(ThisRow.Item("Score1")) + CDbl(ThisRow.Item("Score2")) + CDbl(ThisRow.Item("StdScore3")) + CDbl(ThisRow.Item("StdScore4")) + CDbl(ThisRow.Item("StdScore5"))) & "/" & CStr(Math.Round((CDbl(ThisRow.Item("Score1")) + CDbl(ThisRow.Item("Score2")) + CDbl(ThisRow.Item("StdScore3")) + CDbl(ThisRow.Item("StdScore4")) + CDbl(ThisRow.Item("StdScore5"))) / tempSubjectCount, 1))
+                        If IsDBNull(ThisRow.Item("StdScore3")) = False AndAlso IsDBNull(ThisRow.Item("StdScore4")) = False AndAlso IsDBNull(ThisRow.Item("StdScore5")) = False Then xl_1_AdjustTotal.Text = CStr(CDbl(ThisRow.Item("Score1")) + CDbl(ThisRow.Item("Score2")) + CDbl(ThisRow.Item("StdScore3")) + CDbl(ThisRow.Item("StdScore4")) + CDbl(ThisRow.Item("StdScore5"))) & "/" & CStr(Math.Round((CDbl(ThisRow.Item("Score1")) + CDbl(ThisRow.Item("Score2")) + CDbl(ThisRow.Item("StdScore3")) + CDbl(ThisRow.Item("StdScore4")) + CDbl(ThisRow.Item("StdScore5"))) / tempSubjectCount, 1))
                     Case 1
                         xlExamDiv.Text = "경찰(경행경채)"
                         xl_1_SubjectName01.Text = "형법"
@@ -121,9 +121,9 @@ Partial Public Class RegularExampleMemberReport
                         xl_3_SubjectName04.Text = "선택과목1"
                         xl_3_SubjectName05.Text = "선택과목2"
 
-                        xl_1_Adjust04.Text = ThisRow.Item("StdScore4")
-                        xl_1_Adjust05.Text = ThisRow.Item("StdScore5")
-                        xl_1_AdjustTotal.Text = CStr(CDbl(ThisRow.Item("Score1")) + CDbl(ThisRow.Item("Score2")) + CDbl(ThisRow.Item("Score3")) + CDbl(ThisRow.Item("StdScore4")) + CDbl(ThisRow.Item("StdScore5"))) & "/" & CStr(Math.Round((CDbl(ThisRow.Item("Score1")) + CDbl(ThisRow.Item("Score2")) + CDbl(ThisRow.Item("Score3")) + CDbl(ThisRow.Item("StdScore4")) + CDbl(ThisRow.Item("StdScore5"))) / tempSubjectCount, 1))
+                        If IsDBNull(ThisRow.Item("StdScore4")) = False Then xl_1_Adjust04.Text = ThisRow.Item("StdScore4")
+                        If IsDBNull(ThisRow.Item("StdScore5")) = False Then xl_1_Adjust05.Text = ThisRow.Item("StdScore5")
+                        If IsDBNull(ThisRow.Item("StdScore4")) = False AndAlso IsDBNull(ThisRow.Item("StdScore5")) = False Then xl_1_AdjustTotal.Text = CStr(CDbl(ThisRow.Item("Score1")) + CDbl(ThisRow.Item("Score2")) + CDbl(ThisRow.Item("Score3")) + CDbl(ThisRow.Item("StdScore4")) + CDbl(ThisRow.Item("StdScore5"))) & "/" & CStr(Math.Round((CDbl(ThisRow.Item("Score1")) + CDbl(ThisRow.Item("Score2")) + CDbl(ThisRow.Item("Score3")) + CDbl(ThisRow.Item("StdScore4")) + CDbl(ThisRow.Item("StdScore5"))) / tempSubjectCount, 1))
                 End Select
             Next
 
