@@ -252,9 +252,9 @@ Partial Public Class CaldaTiaMemberReport
                 For Each row As DataRow In DataTable.Rows
                     idx = CInt(row("Question")) - 1
 
-                    ' The case is chosen on the rounded value, so a rate such as 99.6 shows as
-                    ' "100%", while 37.5 keeps the column's own text.
-                    Select Case CInt(row("Rate"))
+                    ' The case is chosen on the unrounded value, so only exactly 0 or 100 shows as
+                    ' a whole number, while 99.6 and 37.5 keep the column's own text.
+                    Select Case CDbl(row("Rate"))
                         Case 0, 100
                             lbAve(idx).Text = String.Format("{0}%", CInt(row("Rate")).ToString)
                         Case Else

@@ -253,10 +253,9 @@ Partial Public Class RegularExampleMemberReport
                 ' exampleIdx, subject and regularCode, not only this one.
                 For Each row As DataRow In ProgramDataBase.DataTable.Rows
                     idx = CInt(row("Question")) - 1               ' 문항번호-1
-                    ' CInt rounds to the nearest integer, halves to even, before the comparison. A
-                    ' rate of 99.6 therefore matches Case 100 and prints "100%", and 0.4 prints
-                    ' "0%".
-                    Select Case CInt(row("Rate"))
+                    ' The rate is compared without rounding, so only a rate of exactly 0 or 100
+                    ' matches Case 0, 100; 99.6 and 0.4 print as they are.
+                    Select Case CDbl(row("Rate"))
                         ' 정답률이 0% 또는 100%이면 정수로 출력
                         Case 0, 100
                             ' Printing the rounded integer drops any decimals, so 100.00 shows as
