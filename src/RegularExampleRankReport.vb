@@ -83,9 +83,10 @@ Public Class RegularExampleRankReport
             Next
             ' MemberCount comes from the first query, not from this table's row count. Example:
             ' AVE values 82, 75, 70 with MemberCount 3 give 227 / 3 = 75.67, shown as 75.7. If the
-            ' first query returned no rows, MemberCount is 0 and this Double division gives NaN or
-            ' Infinity instead of throwing.
-            Me.xlAVE.Text = CStr(Math.Round((TotalSum / MemberCount), 1))
+            ' first query returned no rows, MemberCount is 0 and the average is left blank.
+            If MemberCount > 0 Then
+                Me.xlAVE.Text = CStr(Math.Round((TotalSum / MemberCount), 1))
+            End If
 
         Catch ex As Exception
             ' The error is logged and the report still prints with whatever was filled in so far.
