@@ -247,6 +247,8 @@ Public Class frmCaldaTiaList
                 rpt.ShowPrintMarginsWarning = False
                 Dim printTool As New DevExpress.XtraReports.UI.ReportPrintTool(rpt)
                 printTool.Print()
+                printTool.Dispose()
+                rpt.Dispose()
             Next
         End If
     End Sub

@@ -225,6 +225,8 @@ Public Class frmRegularExampleList
                 rpt.ShowPrintMarginsWarning = False
                 Dim printTool As New DevExpress.XtraReports.UI.ReportPrintTool(rpt)
                 printTool.Print()
+                printTool.Dispose()
+                rpt.Dispose()
             Next
         End If
     End Sub

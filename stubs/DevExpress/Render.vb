@@ -13,6 +13,8 @@ Imports DevExpress.XtraPrinting
 
 Namespace DevExpress.XtraReports.UI
     Public Class ReportPrintTool
+        Implements IDisposable
+
         Public ReadOnly Property Report As XtraReport
 
         Public Sub New(report As XtraReport)
@@ -52,6 +54,10 @@ Namespace DevExpress.XtraReports.UI
                 Report.PageImages(i).Dispose()
             Next
             Report.PageImages.Clear()
+        End Sub
+
+        ''' <summary>The tool holds nothing of its own: Print releases the pages, and the report is the caller's.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
     End Class
 
