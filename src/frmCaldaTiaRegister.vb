@@ -196,6 +196,8 @@ Public Class frmCaldaTiaRegister
                     ExampleIdxOut = CInt(MssqlCommand.ExecuteScalar())
 
                     If ExampleIdxOut > 0 Then
+                        Dim answerTran As SqlTransaction = MssqlConncetion.BeginTransaction()
+                        MssqlCommand.Transaction = answerTran
                         Try
                             ' DELETE EXAMPLE ANSWER
                             MssqlCommand.CommandType = CommandType.StoredProcedure
@@ -246,6 +248,9 @@ Public Class frmCaldaTiaRegister
 
                             Next
 
+                            answerTran.Commit()
+                            MssqlCommand.Transaction = Nothing
+
                             ShowMsg("시험지 수정이 완료되었습니다.", 2)
 
                             AddWorking(WorkingLogDiv.Update, "상시시험 수정", txtExampleTitle.Text, CStr(ExampleIdxOut))
@@ -253,6 +258,8 @@ Public Class frmCaldaTiaRegister
                             Me.DialogResult = System.Windows.Forms.DialogResult.OK
 
                         Catch ex02 As Exception
+                            answerTran.Rollback()
+                            MssqlCommand.Transaction = Nothing
                             MsgBox("시험지 정답 입력에 실패하였습니다.", MsgBoxStyle.Exclamation, "OMR프로")
                             WriteErrorReport("frmCaldaTiaRegister:btnOK_Click_Modify02_02", ex02)
                             Exit Sub

@@ -1492,6 +1492,8 @@ Public Class frmRegularExampleRegister
                     ' and rewritten from the grid. The grid must therefore hold the complete
                     ' answer set, not just the changed rows.
                     If exampleIdxCore > 0 Then
+                        Dim answerTran As SqlTransaction = MssqlConncetion.BeginTransaction()
+                        MssqlCommand.Transaction = answerTran
 
                         Try
                             MssqlCommand.CommandType = CommandType.StoredProcedure
@@ -1542,10 +1544,15 @@ Public Class frmRegularExampleRegister
                                 MssqlCommand.ExecuteNonQuery()
                             Next
 
+                            answerTran.Commit()
+                            MssqlCommand.Transaction = Nothing
+
                             ShowMsg("시험지 수정이 완료되었습니다", 2)
                             AddWorking(WorkingLogDiv.Update, "정시시험 수정", txtExampleTitle.Text, CStr(exampleIdxCore))
                             Me.DialogResult = Windows.Forms.DialogResult.OK
                         Catch ex As Exception
+                            answerTran.Rollback()
+                            MssqlCommand.Transaction = Nothing
                             MsgBox("시험지 정답 입력에 실패하였습니다.", MsgBoxStyle.Exclamation, "OMR프로")
                             WriteErrorReport("frmCaldaTiaRegister:btnOK_Click_Modify02_02", ex)
                             ' Exit Sub inside the Try still runs the outer Finally, which closes

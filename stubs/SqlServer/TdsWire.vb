@@ -194,6 +194,12 @@ Namespace SqlServerStandIn
             w.Write(kind) : BVar(newValue) : BVar(oldValue)
         End Sub
 
+        ''' <summary>ENVCHANGE of the transaction: 8 begin (new descriptor), 9 commit, 10 rollback (old descriptor).</summary>
+        Public Sub TransactionChange(kind As Byte)
+            w.Write(CByte(&HE3)) : w.Write(CUShort(11)) : w.Write(kind)
+            If kind = 8 Then Raw(8, 1, 0, 0, 0, 0, 0, 0, 0, 0) Else Raw(0, 8, 1, 0, 0, 0, 0, 0, 0, 0)
+        End Sub
+
         Public Sub CollationChange()
             w.Write(CByte(&HE3)) : w.Write(CUShort(8)) : w.Write(CByte(7)) : w.Write(CByte(5)) : w.Write(Collation) : w.Write(CByte(0))
         End Sub
