@@ -137,6 +137,7 @@ Public Class frmLogin
             End If
 
         Catch ex As Exception
+            isLoginResult = False
             ProgramMethod.WriteErrorReport(Me.Text, ex)
         End Try
     End Sub
@@ -147,9 +148,13 @@ Public Class frmLogin
         Try
             If chkUserIdSaveTF.Checked = True Then
                 My.Settings.LOGIN_SAVE_ID = txtUserID.Text
+            Else
+                My.Settings.LOGIN_SAVE_ID = ""
             End If
             If chkUserPwdSaveTF.Checked = True Then
                 My.Settings.LOGIN_SAVE_PWD = ProtectSavedPassword(txtUserPwd.Text)
+            Else
+                My.Settings.LOGIN_SAVE_PWD = ""
             End If
             My.Settings.Save()
         Catch ex As Exception
