@@ -48,10 +48,10 @@ Public Class frmMemberRegister
                 DialogResult = Windows.Forms.DialogResult.OK
             End If
         Else
-            ' The result replaces memberCode, so if it comes back empty, the next OK click takes
-            ' the register branch.
-            memberCode = MemberModify(memberCode, txtMemberName.Text, ucMemberMobile.fnGetNumberWithSymbol, cboSex.Text, DF.fnCodeCurrentCode(cboGroup), chkMobileWeb.Checked, txtMemo.Text)
-            If memberCode.Length > 0 Then
+            ' The result is kept apart from memberCode, so an empty result leaves the form in edit
+            ' mode.
+            Dim vModifiedCode As String = MemberModify(memberCode, txtMemberName.Text, ucMemberMobile.fnGetNumberWithSymbol, cboSex.Text, DF.fnCodeCurrentCode(cboGroup), chkMobileWeb.Checked, txtMemo.Text)
+            If vModifiedCode.Length > 0 Then
                 Call ShowMsg(txtMemberName.Text & " 원생이 수정되었습니다.", 2)
                 DialogResult = Windows.Forms.DialogResult.OK
             End If
@@ -128,6 +128,7 @@ Public Class frmMemberRegister
             End With
         Catch ex As Exception
             Call WriteErrorReport(Me.Text, ex)
+            vMemberCode = String.Empty
         Finally
             mssqlConncetion.Close()
         End Try
