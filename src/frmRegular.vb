@@ -149,7 +149,8 @@ Public Class frmRegular
             End If
 
         Catch ex As Exception
-            ' On an error this returns False, so the save in btnOk_Click goes ahead.
+            ' On an error this returns True, so the save in btnOk_Click does not go ahead.
+            returnValue = True
             WriteErrorReport(Me.Text, ex)
         Finally
             MssqlConncetion.Close()
