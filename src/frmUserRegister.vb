@@ -280,8 +280,8 @@ Public Class frmUserRegister
             strValue = "OMR"
             strValue += Microsoft.VisualBasic.Right(Now.Year.ToString, 2)
             strValue += Me.txtUserID.Text.Substring(0, 3).ToUpper
-            strValue += Now.Day.ToString.PadRight(2, "0")
-            strValue += randomClass.Next(0, 99).ToString.PadRight(2, "0")
+            strValue += Now.Day.ToString.PadLeft(2, "0")
+            strValue += randomClass.Next(0, 99).ToString.PadLeft(2, "0")
         Catch ex As Exception
             ProgramMethod.WriteErrorReport(Me.Text, ex)
         End Try
@@ -330,6 +330,14 @@ Public Class frmUserRegister
                 Me.DialogResult = Windows.Forms.DialogResult.OK
             Catch ex As Exception
                 ProgramMethod.WriteErrorReport(Me.Text, ex)
+                Try
+                    ProgramDataBase.MssqlCommand.CommandType = CommandType.Text
+                    ProgramDataBase.MssqlCommand.Parameters.Clear()
+                    ProgramDataBase.MssqlCommand.CommandText = "DROP DATABASE [" + strValue.Replace("]", "]]") + "]"
+                    ProgramDataBase.MssqlCommand.ExecuteNonQuery()
+                Catch dropEx As Exception
+                    ProgramMethod.WriteErrorReport(Me.Text, dropEx)
+                End Try
                 MsgBox("회원가입에 실패하였습니다.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "OMR프로")
                 Me.DialogResult = Windows.Forms.DialogResult.No
                 Exit Sub
