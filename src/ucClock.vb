@@ -1,4 +1,6 @@
 Public Class ucClock
+    Private _lastMinute As Integer = -1
+
     Private Sub ucClock_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' Forced so the designer's placeholder digits are replaced at once, not at the next
         ' minute.
@@ -13,7 +15,7 @@ Public Class ucClock
         Dim _Hour As String = String.Empty
         Dim _Min As String = String.Empty
 
-        If Now.Second = 0 OrElse isForceExecute = True Then
+        If Now.Minute <> _lastMinute OrElse isForceExecute = True Then
             Select Case Now.Hour
                 Case >= 12
                     txtAM.Visible = False
@@ -29,6 +31,7 @@ Public Class ucClock
             End Select
 
             _Min = Now.Minute.ToString.PadLeft(2, "0")
+            _lastMinute = Integer.Parse(_Min)
 
             ' Each digit is an index into imgNumbers, whose images 0 to 9 show that digit.
             txtHour10.ImageIndex = Integer.Parse(_Hour.Chars(0))
