@@ -128,6 +128,18 @@ Public Class CaldaTiaTests
     Public Sub Edit_FilledAnswersReplaced_LockedOnceMarked()
         Dim t = Title()
         Dim idx = NewExam(t)
+        ' A blank score stops the save part-way: the stored answer key stays whole.
+        TestKit.OnDialog(Of frmCaldaTiaRegister)(
+            Sub(f)
+                f.dgvAnswer.Rows(0).Cells(2).Value = 5
+                f.dgvAnswer.Rows(4).Cells(3).Value = ""
+                TestKit.Click(f.btnOK)
+                Assert.Equal("시험지 정답 입력에 실패하였습니다.", TestKit.LastMessage())
+                TestKit.Click(f.btnCancel)
+            End Sub)
+        WithList(idx, Sub(list) TestKit.Click(list.btnExampleMod))
+        Assert.Equal("1,2,3,4,5", Scalar("SELECT string_agg(answer::text, ',' ORDER BY subjectidx, question) FROM tb_caldatia_answer WHERE exampleidx = " & idx))
+
         TestKit.OnDialog(Of frmCaldaTiaRegister)(
             Sub(f)
                 Assert.Equal(t, f.txtExampleTitle.Text)
@@ -226,6 +238,10 @@ Public Class CaldaTiaTests
         rows = DirectCast(std.gcRankTable.DataSource, DataTable).Rows.Cast(Of DataRow)
         Assert.Equal({"10001:64.1:124.1", "10002:50:80", "10004:50:80", "10003:35.9:55.9"}, rows.Select(Function(r) r("MemberCode") & ":" & r("Score3") & ":" & r("TotalScore")))
         Assert.EndsWith("(조정점수)", std.xlExamTitle.Text)
+
+        Dim unmarked = New CaldaTiaRankReport(NewExam(Title()), True)
+        unmarked.CreateDocument()
+        Assert.Equal("", unmarked.xlAVE.Text)                    ' no average of nobody
 
         ' Through the list's 순위표 window: names hidden, adjusted scores, preview and print.
         TestKit.OnDialog(Of frmCaldaTiaRankTable)(

@@ -55,6 +55,16 @@ Public Class LoginTests
             f.Show()
             Assert.Equal(id, f.txtUserID.Text)
             Assert.Equal(Password, f.txtUserPwd.Text)
+            ' Unticked, the saved login goes.
+            f.chkUserIdSaveTF.Checked = False
+            f.chkUserPwdSaveTF.Checked = False
+            Click(f.btnLogin)
+            Assert.Equal(DialogResult.OK, f.DialogResult)
+        End Using
+        Global.OMR_PRO.My.Settings.Reload()
+        Using f As New frmLogin
+            f.Show()
+            Assert.Equal("", f.txtUserID.Text & f.txtUserPwd.Text)
         End Using
     End Sub
 

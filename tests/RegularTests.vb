@@ -163,6 +163,18 @@ Public Class RegularTests
     Public Sub Edit_FilledAnswersReplaced_LockedOnceMarked()
         Dim s = Subjects(1), t = Title()
         Dim idx = NewExam(1, t, s(0), s(1))
+        ' A blank score stops the save part-way: the stored answer key stays whole.
+        TestKit.OnDialog(Of frmRegularExampleRegister)(
+            Sub(f)
+                f.dgvAnswer.Rows(0).Cells(2).Value = 4
+                f.dgvAnswer.Rows(3).Cells(3).Value = ""
+                TestKit.Click(f.btnOK)
+                Assert.Equal("시험지 정답 입력에 실패하였습니다.", TestKit.LastMessage())
+                TestKit.Click(f.btnCancel)
+            End Sub)
+        WithList(idx, Sub(list) TestKit.Click(list.btnExampleMod))
+        Assert.Equal("1,2,1,2", Scalar("SELECT string_agg(answer::text, ',' ORDER BY subjectidx, question) FROM tb_regular_example_answer WHERE exampleidx = " & idx))
+
         TestKit.OnDialog(Of frmRegularExampleRegister)(
             Sub(f)
                 Assert.True(f.rdoType2.Checked)
@@ -246,6 +258,11 @@ Public Class RegularTests
         Assert.Equal({"20001:1", "20003:2"}, rows.Select(Function(r) r("MemberCode") & ":" & r("TotalRank")))
         Assert.Equal("2", men.xlMemberCount.Text)
         Assert.Equal("87.5", men.xlAVE.Text)                    ' averages 100 and 75
+
+        Dim s = Subjects(1)
+        Dim unmarked = New RegularExampleRankReport(NewExam(1, Title(), s(0), s(1)), 1, "", True, "")
+        unmarked.CreateDocument()
+        Assert.Equal("", unmarked.xlAVE.Text)                   ' no average of nobody
 
         Dim tax = New RegularExampleRankReport(official, 2, "02", False, "")
         tax.CreateDocument()
