@@ -1,5 +1,5 @@
 Imports System.Data.OleDb
-Imports OMRLib
+Imports OmrMarkEngine.Core
 Imports System.Drawing
 Imports DevExpress.XtraReports.UI
 Imports DevExpress.XtraPrinting
