@@ -142,15 +142,15 @@ Public Class frmMain
                 For Each fm As System.Windows.Forms.Form In Me.MdiChildren
                     If Not fm Is Nothing Then
                         If Not fm.Disposing Then
-                            If tcChildeForm.TabPages(fm.Name.ToString) Is Nothing Then
+                            If tcChildeForm.TabPages(fm.Name) Is Nothing Then
                                 Dim pt As New System.Windows.Forms.TabPage(fm.Text)
-                                pt.Name = fm.Name.ToString
-                                pt.Tag = fm.Name.ToString
+                                pt.Name = fm.Name
+                                pt.Tag = fm.Name
                                 tcChildeForm.Controls.Add(pt)
                             End If
                         Else
-                            If Not tcChildeForm.TabPages(fm.Name.ToString) Is Nothing Then
-                                tcChildeForm.TabPages(fm.Name.ToString).Dispose()
+                            If Not tcChildeForm.TabPages(fm.Name) Is Nothing Then
+                                tcChildeForm.TabPages(fm.Name).Dispose()
                             End If
                         End If
                     End If

@@ -38,7 +38,7 @@ Public Class ucMemberGroup
             Me.tvMemberGroup.Nodes.Clear()
             newNode.Text = "전체 그룹"
             ' Tag holds the group index that AfterSelect copies into groupIdx.
-            newNode.Tag = CInt(0)
+            newNode.Tag = 0
 
             newNode.ImageIndex = 0
             newNode.SelectedImageIndex = 1
