@@ -146,12 +146,10 @@ Module ProgramMethod
 #End Region
 
     Public Function AddWorking(inWorkDiv As WorkingLogDiv, inWork As String) As Integer
-        Dim rtn As Integer = AddWorking(inWorkDiv, inWork, "")
-        Return rtn
+        Return AddWorking(inWorkDiv, inWork, "")
     End Function
     Public Function AddWorking(inWorkDiv As WorkingLogDiv, inWork As String, inWorkmemo As String) As Integer
-        Dim rtn As Integer = AddWorking(inWorkDiv, inWork, inWorkmemo, "")
-        Return rtn
+        Return AddWorking(inWorkDiv, inWork, inWorkmemo, "")
     End Function
     Public Function AddWorking(inWorkDiv As WorkingLogDiv, inWork As String, inWorkmemo As String, inMemberCode As String) As Integer
         Dim result As Integer = 0
@@ -208,14 +206,12 @@ Module ProgramMethod
 
     Public Function SmsSendAdmin(PhoneNumber As String, Message As String) As Boolean
         ' Sends at once, with the fixed callback number.
-        Dim result As Boolean = SmsSendAdmin(PhoneNumber, "15000000", Message, Now())
-        Return result
+        Return SmsSendAdmin(PhoneNumber, "15000000", Message, Now())
     End Function
     Public Function SmsSendAdmin(PhoneNumber As String, CallBack As String, Message As String, ReserveDate As Date) As Boolean
         ' SMS goes through SmsConnectionString, not the main ConnectionString.
         Dim msconn As New SqlConnection(ProgramDataBase.SmsConnectionString)
-        Dim result As Boolean = fnSmsSend_Talnemex(msconn, PublicVars.AdminCode, PhoneNumber, CallBack, Message)
-        Return result
+        Return fnSmsSend_Talnemex(msconn, PublicVars.AdminCode, PhoneNumber, CallBack, Message)
     End Function
 #End Region
 

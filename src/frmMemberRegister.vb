@@ -48,10 +48,7 @@ Public Class frmMemberRegister
                 DialogResult = Windows.Forms.DialogResult.OK
             End If
         Else
-            ' The result is kept apart from memberCode, so an empty result leaves the form in edit
-            ' mode.
-            Dim vModifiedCode As String = MemberModify(memberCode, txtMemberName.Text, ucMemberMobile.fnGetNumberWithSymbol, cboSex.Text, DF.fnCodeCurrentCode(cboGroup), chkMobileWeb.Checked, txtMemo.Text)
-            If vModifiedCode.Length > 0 Then
+            If MemberModify(memberCode, txtMemberName.Text, ucMemberMobile.fnGetNumberWithSymbol, cboSex.Text, DF.fnCodeCurrentCode(cboGroup), chkMobileWeb.Checked, txtMemo.Text).Length > 0 Then
                 Call ShowMsg(txtMemberName.Text & " 원생이 수정되었습니다.", 2)
                 DialogResult = Windows.Forms.DialogResult.OK
             End If
