@@ -42,7 +42,7 @@ Partial Public Class RegularExampleMemberReport
             lblExamName.Text = String.Format("♠ {0}", subjectName(idx))
             bnd4.Controls.Add(lblExamName)
 
-            For dtl = 0 To Q_Grp_Q - 1
+            For block = 0 To Q_Grp_Q - 1
                 Dim lblNo_Header As New XRLabel
                 Dim lblAnsR_Header As New XRLabel
                 Dim lblAnsI_Header As New XRLabel
@@ -62,21 +62,21 @@ Partial Public Class RegularExampleMemberReport
                 lblNo_Header.Text = "No."
                 bnd4.Controls.Add(lblNo_Header)
 
-                For test1 = 0 To 19
+                For column = 0 To 19
                     'No.
                     Dim lblNo As New XRLabel
                     ' The left border is omitted because the cell to the left already draws it
                     ' with its right border.
                     lblNo.Borders = BorderSide.Right Or BorderSide.Bottom Or BorderSide.Top
                     ' A cell's left edge is 8 + 110 + 34 * column, so the 20th cell ends at 798.
-                    lblNo.LocationF = New PointF(ctrSortX + 110 + (34 * test1), ctrSortY + 33 + (collectTitle_idx * 23))
+                    lblNo.LocationF = New PointF(ctrSortX + 110 + (34 * column), ctrSortY + 33 + (collectTitle_idx * 23))
                     lblNo.Padding = New PaddingInfo(2, 2, 0, 0, 100)
                     lblNo.SizeF = New SizeF(34, 23)
                     lblNo.StyleName = "cstTableHeader"
                     lblNo.StylePriority.UseBorders = False
                     ' The integer plus the string is added as numbers, not joined as text. The
                     ' second block's fifth column shows 25.
-                    lblNo.Text = (test1 + 1) + (dtl * 20).ToString
+                    lblNo.Text = (column + 1) + (block * 20).ToString
                     bnd4.Controls.Add(lblNo)
                 Next
                 collectTitle_idx += 1
@@ -91,19 +91,19 @@ Partial Public Class RegularExampleMemberReport
                 lblAnsR_Header.Text = "정답"
                 bnd4.Controls.Add(lblAnsR_Header)
 
-                For test1 = 0 To 19
-                    lblAnsR(test1 + dtl * 20) = New XRLabel
-                    lblAnsR(test1 + dtl * 20).Borders = BorderSide.Right Or BorderSide.Bottom
-                    lblAnsR(test1 + dtl * 20).LocationF = New PointF(ctrSortX + 110 + (34 * test1), ctrSortY + 33 + (collectTitle_idx * 23))
-                    lblAnsR(test1 + dtl * 20).Padding = New PaddingInfo(2, 2, 0, 0, 100)
-                    lblAnsR(test1 + dtl * 20).SizeF = New SizeF(34, 23)
-                    lblAnsR(test1 + dtl * 20).StyleName = "cstTableBody"
-                    lblAnsR(test1 + dtl * 20).BackColor = Color.White
+                For column = 0 To 19
+                    lblAnsR(column + block * 20) = New XRLabel
+                    lblAnsR(column + block * 20).Borders = BorderSide.Right Or BorderSide.Bottom
+                    lblAnsR(column + block * 20).LocationF = New PointF(ctrSortX + 110 + (34 * column), ctrSortY + 33 + (collectTitle_idx * 23))
+                    lblAnsR(column + block * 20).Padding = New PaddingInfo(2, 2, 0, 0, 100)
+                    lblAnsR(column + block * 20).SizeF = New SizeF(34, 23)
+                    lblAnsR(column + block * 20).StyleName = "cstTableBody"
+                    lblAnsR(column + block * 20).BackColor = Color.White
                     ' Turning off style priority lets the borders and back colour set on the label
                     ' win over cstTableBody.
-                    lblAnsR(test1 + dtl * 20).StylePriority.UseBorders = False
-                    lblAnsR(test1 + dtl * 20).StylePriority.UseBackColor = False
-                    bnd4.Controls.Add(lblAnsR(test1 + dtl * 20))
+                    lblAnsR(column + block * 20).StylePriority.UseBorders = False
+                    lblAnsR(column + block * 20).StylePriority.UseBackColor = False
+                    bnd4.Controls.Add(lblAnsR(column + block * 20))
                 Next
 
                 collectTitle_idx += 1
@@ -118,20 +118,20 @@ Partial Public Class RegularExampleMemberReport
                 lblAnsI_Header.Text = "기재답"
                 bnd4.Controls.Add(lblAnsI_Header)
 
-                For test1 = 0 To 19
-                    lblAnsI(test1 + dtl * 20) = New XRLabel
-                    lblAnsI(test1 + dtl * 20).Borders = BorderSide.Right Or BorderSide.Bottom
-                    lblAnsI(test1 + dtl * 20).LocationF = New PointF(ctrSortX + 110 + (34 * test1), ctrSortY + 33 + (collectTitle_idx * 23))
-                    lblAnsI(test1 + dtl * 20).Padding = New PaddingInfo(2, 2, 0, 0, 100)
-                    lblAnsI(test1 + dtl * 20).SizeF = New SizeF(34, 23)
-                    lblAnsI(test1 + dtl * 20).StyleName = "cstTableBody"
-                    lblAnsI(test1 + dtl * 20).BackColor = Color.FromArgb(250, 236, 234)
-                    lblAnsI(test1 + dtl * 20).Font = New Font("맑은 고딕", 8, FontStyle.Bold)
-                    lblAnsI(test1 + dtl * 20).StylePriority.UseBorders = False
-                    lblAnsI(test1 + dtl * 20).StylePriority.UseBackColor = False
+                For column = 0 To 19
+                    lblAnsI(column + block * 20) = New XRLabel
+                    lblAnsI(column + block * 20).Borders = BorderSide.Right Or BorderSide.Bottom
+                    lblAnsI(column + block * 20).LocationF = New PointF(ctrSortX + 110 + (34 * column), ctrSortY + 33 + (collectTitle_idx * 23))
+                    lblAnsI(column + block * 20).Padding = New PaddingInfo(2, 2, 0, 0, 100)
+                    lblAnsI(column + block * 20).SizeF = New SizeF(34, 23)
+                    lblAnsI(column + block * 20).StyleName = "cstTableBody"
+                    lblAnsI(column + block * 20).BackColor = Color.FromArgb(250, 236, 234)
+                    lblAnsI(column + block * 20).Font = New Font("맑은 고딕", 8, FontStyle.Bold)
+                    lblAnsI(column + block * 20).StylePriority.UseBorders = False
+                    lblAnsI(column + block * 20).StylePriority.UseBackColor = False
                     ' Without UseFont = False, the style's font would replace this bold font.
-                    lblAnsI(test1 + dtl * 20).StylePriority.UseFont = False
-                    bnd4.Controls.Add(lblAnsI(test1 + dtl * 20))
+                    lblAnsI(column + block * 20).StylePriority.UseFont = False
+                    bnd4.Controls.Add(lblAnsI(column + block * 20))
                 Next
 
                 collectTitle_idx += 1
@@ -146,17 +146,17 @@ Partial Public Class RegularExampleMemberReport
                 lblAnsA_Header.Text = "정오표"
                 bnd4.Controls.Add(lblAnsA_Header)
 
-                For test1 = 0 To 19
-                    lblAnsA(test1 + dtl * 20) = New XRLabel
-                    lblAnsA(test1 + dtl * 20).Borders = BorderSide.Right Or BorderSide.Bottom
-                    lblAnsA(test1 + dtl * 20).LocationF = New PointF(ctrSortX + 110 + (34 * test1), ctrSortY + 33 + (collectTitle_idx * 23))
-                    lblAnsA(test1 + dtl * 20).Padding = New PaddingInfo(2, 2, 0, 0, 100)
-                    lblAnsA(test1 + dtl * 20).SizeF = New SizeF(34, 23)
-                    lblAnsA(test1 + dtl * 20).StyleName = "cstTableBody"
-                    lblAnsA(test1 + dtl * 20).BackColor = Color.White
-                    lblAnsA(test1 + dtl * 20).StylePriority.UseBorders = False
-                    lblAnsA(test1 + dtl * 20).StylePriority.UseBackColor = False
-                    bnd4.Controls.Add(lblAnsA(test1 + dtl * 20))
+                For column = 0 To 19
+                    lblAnsA(column + block * 20) = New XRLabel
+                    lblAnsA(column + block * 20).Borders = BorderSide.Right Or BorderSide.Bottom
+                    lblAnsA(column + block * 20).LocationF = New PointF(ctrSortX + 110 + (34 * column), ctrSortY + 33 + (collectTitle_idx * 23))
+                    lblAnsA(column + block * 20).Padding = New PaddingInfo(2, 2, 0, 0, 100)
+                    lblAnsA(column + block * 20).SizeF = New SizeF(34, 23)
+                    lblAnsA(column + block * 20).StyleName = "cstTableBody"
+                    lblAnsA(column + block * 20).BackColor = Color.White
+                    lblAnsA(column + block * 20).StylePriority.UseBorders = False
+                    lblAnsA(column + block * 20).StylePriority.UseBackColor = False
+                    bnd4.Controls.Add(lblAnsA(column + block * 20))
                 Next
 
                 collectTitle_idx += 1
@@ -171,20 +171,20 @@ Partial Public Class RegularExampleMemberReport
                 lblRsTB_Header.Text = "정답률"
                 bnd4.Controls.Add(lblRsTB_Header)
 
-                For test1 = 0 To 19
-                    lblRsTB(test1 + dtl * 20) = New XRLabel
-                    lblRsTB(test1 + dtl * 20).Borders = BorderSide.Right Or BorderSide.Bottom
-                    lblRsTB(test1 + dtl * 20).LocationF = New PointF(ctrSortX + 110 + (34 * test1), ctrSortY + 33 + (collectTitle_idx * 23))
-                    lblRsTB(test1 + dtl * 20).Padding = New PaddingInfo(2, 2, 0, 0, 100)
-                    lblRsTB(test1 + dtl * 20).SizeF = New SizeF(34, 23)
-                    lblRsTB(test1 + dtl * 20).StyleName = "cstTableBody"
-                    lblRsTB(test1 + dtl * 20).Font = New Font("맑은 고딕", 7)
-                    lblRsTB(test1 + dtl * 20).StylePriority.UseFont = False
-                    lblRsTB(test1 + dtl * 20).BackColor = Color.FromArgb(250, 236, 234)
-                    lblRsTB(test1 + dtl * 20).TextAlignment = TextAlignment.MiddleCenter
-                    lblRsTB(test1 + dtl * 20).StylePriority.UseBorders = False
-                    lblRsTB(test1 + dtl * 20).StylePriority.UseBackColor = False
-                    bnd4.Controls.Add(lblRsTB(test1 + dtl * 20))
+                For column = 0 To 19
+                    lblRsTB(column + block * 20) = New XRLabel
+                    lblRsTB(column + block * 20).Borders = BorderSide.Right Or BorderSide.Bottom
+                    lblRsTB(column + block * 20).LocationF = New PointF(ctrSortX + 110 + (34 * column), ctrSortY + 33 + (collectTitle_idx * 23))
+                    lblRsTB(column + block * 20).Padding = New PaddingInfo(2, 2, 0, 0, 100)
+                    lblRsTB(column + block * 20).SizeF = New SizeF(34, 23)
+                    lblRsTB(column + block * 20).StyleName = "cstTableBody"
+                    lblRsTB(column + block * 20).Font = New Font("맑은 고딕", 7)
+                    lblRsTB(column + block * 20).StylePriority.UseFont = False
+                    lblRsTB(column + block * 20).BackColor = Color.FromArgb(250, 236, 234)
+                    lblRsTB(column + block * 20).TextAlignment = TextAlignment.MiddleCenter
+                    lblRsTB(column + block * 20).StylePriority.UseBorders = False
+                    lblRsTB(column + block * 20).StylePriority.UseBackColor = False
+                    bnd4.Controls.Add(lblRsTB(column + block * 20))
 
                 Next
 
