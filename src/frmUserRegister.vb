@@ -311,7 +311,7 @@ Public Class frmUserRegister
                     .Add("@UserId", SqlDbType.VarChar).Value = Me.txtUserID.Text
                     .Add("@UserPwd_MD5", SqlDbType.VarChar).Value = NControlLibrary3.DF.fnReturnMD5(Me.txtUserPwd.Text)
                     .Add("@UserPwd_SHA256", SqlDbType.VarChar).Value = PasswordSHA256.EncryptSHA256(Me.txtUserPwd.Text)
-                    .Add("@PwdHint", SqlDbType.VarChar).Value = Me.txtUserPwd.Text.Substring(0, 4)
+                    .Add("@PwdHint", SqlDbType.VarChar).Value = String.Empty
                     .Add("@UserName", SqlDbType.VarChar).Value = Me.txtName.Text
                     .Add("@UserTel", SqlDbType.VarChar).Value = Me.txtTel.SetNumber
                     .Add("@UserMobile", SqlDbType.VarChar).Value = Me.txtMobile.SetNumber

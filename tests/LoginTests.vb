@@ -17,6 +17,8 @@ Public Class LoginTests
     Public Sub SignUpMakesTheAcademyDatabaseAndLogsIn()
         Dim code = NewAcademy()
         Assert.Equal(1, Query("SELECT 1 FROM information_schema.schemata WHERE schema_name = '" & code.ToLower() & "'").Rows.Count)
+        ' No part of the password is stored as it is typed.
+        Assert.Equal("", Query("SELECT pwdhint FROM pj_omr_server.tb_company WHERE admincode = '" & code & "'").Rows(0)(0))
     End Sub
 
     <Fact>
