@@ -211,7 +211,7 @@ Module ProgramMethod
     Public Function SmsSendAdmin(PhoneNumber As String, CallBack As String, Message As String, ReserveDate As Date) As Boolean
         ' SMS goes through SmsConnectionString, not the main ConnectionString.
         Dim msconn As New SqlConnection(ProgramDataBase.SmsConnectionString)
-        Return fnSmsSend_Talnemex(msconn, PublicVars.AdminCode, PhoneNumber, CallBack, Message)
+        Return fnSmsSend_Talnemex(msconn, PublicVars.AdminCode, PhoneNumber, CallBack, Message, ReserveDate)
     End Function
 #End Region
 

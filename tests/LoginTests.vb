@@ -114,11 +114,14 @@ Public Class LoginTests
         Dim req = Query("SELECT paydiv, payamount, paybank, confirmtf FROM pj_omr_server.tb_usage_fee WHERE admincode = '" & code & "'")
         Assert.Equal(1, req.Rows.Count)
         Assert.Equal({"C", "33000", "신한은행", "False"}, req.Rows(0).ItemArray.Select(Function(v) CStr(v)).ToArray())
+        ' A reserved message goes out with its reserved time.
+        Assert.True(ProgramMethod.SmsSendAdmin("010-1234-5678", "15000000", "예약", #1/2/2030 9:00:00 AM#))
         Dim sms = File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SmsOutbox.txt")) _
             .Where(Function(l) l.Contains(vbTab & code & vbTab)).ToArray()
-        Assert.Equal(2, sms.Length)
+        Assert.Equal(3, sms.Length)
         Assert.Contains("계좌:신한은행/", sms(0))
         Assert.Contains("입금자:홍길동 은행:신한은행", sms(1))
+        Assert.StartsWith("2030-01-02 09:00:00" & vbTab, sms(2))
     End Sub
 
 End Class

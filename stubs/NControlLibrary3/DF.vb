@@ -167,12 +167,12 @@ Namespace NControlLibrary3
             Return "0"
         End Function
 
-        ''' <summary>No SMS gateway: the message goes as one line to SmsOutbox.txt next to the program.</summary>
+        ''' <summary>No SMS gateway: the message goes as one line to SmsOutbox.txt next to the program, with the time to send it.</summary>
         Public Function fnSmsSend_Talnemex(conn As SqlConnection, adminCode As String, phoneNumber As String,
-                                           callBack As String, message As String) As Boolean
+                                           callBack As String, message As String, reserveDate As Date) As Boolean
             Try
                 File.AppendAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SmsOutbox.txt"),
-                    String.Join(vbTab, Now.ToString("yyyy-MM-dd HH:mm:ss"), adminCode, phoneNumber, callBack,
+                    String.Join(vbTab, reserveDate.ToString("yyyy-MM-dd HH:mm:ss"), adminCode, phoneNumber, callBack,
                                 message.Replace(vbCr, " ").Replace(vbLf, " ")) & Environment.NewLine)
                 Return True
             Catch
