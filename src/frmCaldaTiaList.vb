@@ -152,14 +152,17 @@ Public Class frmCaldaTiaList
         ' Files are deleted, the list is refreshed and the log is written only after RemoveQuery
         ' returns True.
         If RemoveQuery("상시시험 " & exampleTitle & "의 체크된 값을", "TB_CALDATIA_MARK", "ExampleIdx", CStr(exampleIdx), False) = True Then
-            ' The sheet folder is today's date in yyyyMMdd form, an underscore, then the title.
-            ' Only its files are deleted, and only when that folder exists; the folder itself
-            ' stays.
-            Dim dirPath As String = String.Format("{0}\Ex_Answer_Sheet\{1}_{2}", Application.StartupPath, Now.ToString("yyyyMMdd"), exampleTitle)
+            ' Each marking day has its own sheet folder: that day's date in yyyyMMdd form, an
+            ' underscore, then the title. The files of every such folder of this title are
+            ' deleted; the folders themselves stay.
+            Dim sheetRoot As String = String.Format("{0}\Ex_Answer_Sheet", Application.StartupPath)
 
-            If IO.Directory.Exists(dirPath) = True Then
-                For Each FILE_NAME As String In IO.Directory.GetFiles(dirPath)
-                    IO.File.Delete(FILE_NAME)
+            If IO.Directory.Exists(sheetRoot) = True Then
+                For Each dirPath As String In IO.Directory.GetDirectories(sheetRoot)
+                    If Mid(IO.Path.GetFileName(dirPath), 10) <> exampleTitle Then Continue For
+                    For Each FILE_NAME As String In IO.Directory.GetFiles(dirPath)
+                        IO.File.Delete(FILE_NAME)
+                    Next
                 Next
             End If
 

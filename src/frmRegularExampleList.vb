@@ -141,11 +141,14 @@ Public Class frmRegularExampleList
         End If
 
         If RemoveQuery("정시시험 " & exampleTitle & "의 체크된 값을", "TB_REGULAR_EXAMPLE_MARK", "ExampleIdx", CStr(exampleIdx), False) = True Then
-            Dim dirPath As String = String.Format("{0}\Ex_Answer_Sheet\{1}_{2}", Application.StartupPath, Now.ToString("yyyyMMdd"), exampleTitle)
+            Dim sheetRoot As String = String.Format("{0}\Ex_Answer_Sheet", Application.StartupPath)
 
-            If IO.Directory.Exists(dirPath) = True Then
-                For Each FILE_NAME As String In IO.Directory.GetFiles(dirPath)
-                    IO.File.Delete(FILE_NAME)
+            If IO.Directory.Exists(sheetRoot) = True Then
+                For Each dirPath As String In IO.Directory.GetDirectories(sheetRoot)
+                    If Mid(IO.Path.GetFileName(dirPath), 10) <> exampleTitle Then Continue For
+                    For Each FILE_NAME As String In IO.Directory.GetFiles(dirPath)
+                        IO.File.Delete(FILE_NAME)
+                    Next
                 Next
             End If
 

@@ -67,8 +67,8 @@ Public Class CaldaTiaTests
                          End Sub)
     End Sub
 
-    Private Shared Function SheetDir(examTitle As String) As String
-        Return Path.Combine(Application.StartupPath, "Ex_Answer_Sheet", Now.ToString("yyyyMMdd") & "_" & examTitle)
+    Private Shared Function SheetDir(examTitle As String, Optional daysAgo As Integer = 0) As String
+        Return Path.Combine(Application.StartupPath, "Ex_Answer_Sheet", Today.AddDays(-daysAgo).ToString("yyyyMMdd") & "_" & examTitle)
     End Function
 
     Private Shared Function Texts(item As ListViewItem) As String()
@@ -197,11 +197,14 @@ Public Class CaldaTiaTests
         Dim t = Title()
         Dim idx = NewExam(t)
         Mark(idx, "10001", "1,2,3,4,5")
-        Directory.CreateDirectory(SheetDir(t))
-        File.WriteAllText(Path.Combine(SheetDir(t), "0001.txt"), "MEMBER=10001")
+        ' Sheets stored today and on an earlier day are all cleared.
+        For Each folder In {SheetDir(t), SheetDir(t, 3)}
+            Directory.CreateDirectory(folder)
+            File.WriteAllText(Path.Combine(folder, "0001.txt"), "MEMBER=10001")
+        Next
         WithList(idx, Sub(list) TestKit.Click(list.btnMarkDel))
         Assert.Equal(0L, Scalar("SELECT count(*) FROM tb_caldatia_mark WHERE exampleidx = " & idx))
-        Assert.Empty(Directory.GetFiles(SheetDir(t)))
+        Assert.Empty(Directory.GetFiles(SheetDir(t)).Concat(Directory.GetFiles(SheetDir(t, 3))))
     End Sub
 
     <Fact>

@@ -84,8 +84,8 @@ Public Class RegularTests
         Return previews.Count
     End Function
 
-    Private Shared Function SheetDir(examTitle As String) As String
-        Return Path.Combine(Application.StartupPath, "Ex_Answer_Sheet", Now.ToString("yyyyMMdd") & "_" & examTitle)
+    Private Shared Function SheetDir(examTitle As String, Optional daysAgo As Integer = 0) As String
+        Return Path.Combine(Application.StartupPath, "Ex_Answer_Sheet", Today.AddDays(-daysAgo).ToString("yyyyMMdd") & "_" & examTitle)
     End Function
 
     Private Shared Function PoliceExam(examTitle As String) As Integer
@@ -228,12 +228,16 @@ Public Class RegularTests
         Dim t = Title()
         Dim idx = NewExam(2, t, Subjects(2)(0))
         Mark(idx, "20001", "01", "1,2")
-        Directory.CreateDirectory(SheetDir(t))
-        File.WriteAllText(Path.Combine(SheetDir(t), "0001.txt"), "MEMBER=20001")
+        ' Sheets stored today and on an earlier day are all cleared.
+        For Each folder In {SheetDir(t), SheetDir(t, 3)}
+            Directory.CreateDirectory(folder)
+            File.WriteAllText(Path.Combine(folder, "0001.txt"), "MEMBER=20001")
+        Next
         WithList(idx, Sub(list) TestKit.Click(list.btnMarkDel))
         Assert.Equal(0L, Scalar("SELECT count(*) FROM tb_regular_example_mark WHERE exampleidx = " & idx))
-        Assert.Empty(Directory.GetFiles(SheetDir(t)))
+        Assert.Empty(Directory.GetFiles(SheetDir(t)).Concat(Directory.GetFiles(SheetDir(t, 3))))
         Directory.Delete(SheetDir(t))
+        Directory.Delete(SheetDir(t, 3))
     End Sub
 
     <Fact>
