@@ -214,8 +214,11 @@ Public Class frmCaldaTiaRegister
                             MssqlCommand.ExecuteNonQuery()
 
                         Catch ex02 As Exception
+                            answerTran.Rollback()
+                            MssqlCommand.Transaction = Nothing
                             MsgBox("시험지 정답 수정에 실패하였습니다.", MsgBoxStyle.Exclamation, "OMR프로")
                             WriteErrorReport(Me.Text, ex02)
+                            Exit Sub
 
                         End Try
 

@@ -1509,10 +1509,12 @@ Public Class frmRegularExampleRegister
                             MssqlCommand.ExecuteNonQuery()
 
                         Catch ex As Exception
-                            ' If the delete fails, the message is shown and the insert below still
-                            ' runs.
+                            ' If the delete fails, nothing is inserted: the stored answers stay.
+                            answerTran.Rollback()
+                            MssqlCommand.Transaction = Nothing
                             MsgBox("시험지 정답 수정에 실패하였습니다.", MsgBoxStyle.Exclamation, "OMR프로")
                             WriteErrorReport(Me.Text, ex)
+                            Exit Sub
                         End Try
 
                         Try
