@@ -333,6 +333,8 @@ Public Class RegularTests
         Assert.Equal("2/2", report.xl_1_RankTotal.Text)
         Assert.Equal({"40", "60"}, {report.xl_1_Adjust04.Text, report.xl_1_Adjust05.Text})
         Assert.Equal({"75", "100", "400"}, {report.xl_1_AVE_All_01.Text, report.xl_1_AVE_TOP10_01.Text, report.xl_1_AVE_All_Total.Text})
+        ' Means over 5 subjects in bands of 10: the member's 350 in band 7 (green), the average 400 in band 8 (red).
+        Assert.Equal({Color.Green, Color.Red}, {7, 8}.Select(Function(d) report.chtBnd2.Series(0).Points(d).Color))
         Assert.Contains("350/70", {report.Score1_6.Text, report.Score2_6.Text, report.Score3_6.Text, report.Score4_6.Text, report.Score5_6.Text, report.Score6_6.Text})
 
         ClosePreviews()
